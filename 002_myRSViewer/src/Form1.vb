@@ -57,7 +57,7 @@ Public Class Form1
 
         Me.Text = rsSrv.Url
         ShowTree()
-        lblMsg.Text = "連線成功"
+        If lblMsg.Text = "" Then lblMsg.Text = "連線成功"
         EnableButtons(True)
 
 
@@ -302,7 +302,7 @@ Public Class Form1
             For i = 0 To strFiles.Length - 1
                 Dim strArray() As String = Nothing
                 Dim strReportName As String
-                Dim strSymbol As String = "\"
+                Dim strSymbol As String = "\/"
                 Dim charSeparators() As Char = strSymbol.ToCharArray
                 '取得選取的報表檔名
                 strArray = strFiles(i).Split(charSeparators)
@@ -318,7 +318,7 @@ Public Class Form1
                 Try
                     Cursor.Current = Cursors.WaitCursor
 
-                    Dim bytes(CInt(fs.Length)) As [Byte]
+                    Dim bytes(CInt(fs.Length) - 1) As [Byte]
                     ' Read the file into a byte array
                     fs.Read(bytes, 0, Fix(fs.Length))
                     'Close the File Stream
@@ -379,12 +379,12 @@ Public Class Form1
                 rsSrv.DeleteItem(strPath)
                 'Remove the item from the TreeView1.       
                 delNode.Parent.Nodes.Remove(delNode)
+                lblMsg.Text = "刪除成功"
             Catch ex As Exception
                 Me.lblMsg.Text = ex.Message
             Finally
                 Cursor.Current = Cursors.Default
             End Try
-            lblMsg.Text = "刪除成功"
         End If
     End Sub
 
