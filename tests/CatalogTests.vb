@@ -10,6 +10,7 @@ Public Class CatalogTests
 
     <Fact>
     Public Sub ConnectListsTheWholeCatalog()
+        Open.Server.Catalog("/Logo.png") = New ReportServer.CatalogEntry With {.Path = "/Logo.png", .TypeName = "Resource"}
         Using form = Connect(Open.Url)
             Assert.Equal("連線成功", form.lblMsg.Text)
             Assert.True(form.refreshButton.Enabled)
@@ -17,6 +18,7 @@ Public Class CatalogTests
             Assert.Equal("sales reports", Node(form, "/Sales").ToolTipText)
             Assert.Equal(2, Node(form, "/Sales/Q1").ImageIndex)
             Assert.Equal(5, Node(form, "/DS").ImageIndex)
+            Assert.Equal(3, Node(form, "/Logo.png").ImageIndex)
         End Using
     End Sub
 
@@ -54,13 +56,30 @@ Public Class CatalogTests
     End Sub
 
     <Fact>
-    Public Sub DroppingOntoAFolderMovesTheItem()
+    Public Sub DraggingOntoAFolderMovesTheDraggedItem()
         Using form = Connect(Open.Url)
-            Drop(form, Node(form, "/DS"), Node(form, "/Sales"))
+            SelectNode(form, "/Sales/Q1")
+            Drop(form, Drag(form, Node(form, "/DS")), Node(form, "/Sales"))
             Assert.Equal("DataSource", Open.Server.Catalog("/Sales/DS").TypeName)
             Assert.False(Open.Server.Catalog.ContainsKey("/DS"))
+            Assert.True(Open.Server.Catalog.ContainsKey("/Sales/Q1"))
             Assert.Null(Node(form, "/DS"))
             Assert.Equal(5, Node(form, "/Sales/DS").ImageIndex)
+
+            'A folder made since the last refresh.
+            SelectNode(form, "/")
+            form.itemNewFolder.PerformClick()
+            Opened(Of AddFolder)().txtName.Text = "Stock"
+            Opened(Of AddFolder)().Button1.PerformClick()
+            Drop(form, Drag(form, Node(form, "/Stock")), Node(form, "/Sales"))
+            Assert.True(Open.Server.Catalog.ContainsKey("/Sales/Stock"))
+            Assert.Null(Node(form, "/Stock"))
+            Assert.NotNull(Node(form, "/Sales/Stock"))
+
+            'A folder dropped into itself: the server's refusal is shown.
+            Drop(form, Drag(form, Node(form, "/Sales")), Node(form, "/Sales/Stock"))
+            Assert.Contains("into itself", form.lblMsg.Text)
+            Assert.NotNull(Node(form, "/Sales/Stock"))
         End Using
     End Sub
 
@@ -71,15 +90,38 @@ Public Class CatalogTests
             Answer(Of frmDataSource)(Sub(dialog)
                                          dialog.txtName.Text = "Northwind"
                                          dialog.txtDescrib.Text = "demo data"
-                                         dialog.txtID.Text = "sa"
+                                         dialog.rb1.Checked = True
+                                         dialog.chkWindows.Checked = True
                                          dialog.Button1.PerformClick()
                                      End Sub)
             form.itemDataSource.PerformClick()
             Dim entry = Open.Server.Catalog("/Sales/Northwind")
+            Dim sent = Function(name As String) entry.DataSource.Elements().SingleOrDefault(Function(e) e.Name.LocalName = name)?.Value
             Assert.Equal("demo data", entry.Properties("Description"))
-            Assert.Equal("sa", entry.DataSource.Elements().Single(Function(e) e.Name.LocalName = "UserName").Value)
-            Assert.Equal("Store", entry.DataSource.Elements().Single(Function(e) e.Name.LocalName = "CredentialRetrieval").Value)
+            Assert.Equal("Prompt", sent("CredentialRetrieval"))
+            Assert.Equal("true", sent("WindowsCredentials"))
             Assert.Equal(5, Node(form, "/Sales/Northwind").ImageIndex)
+            Assert.True(form.Enabled)
+
+            'The same dialog again, storing an ID and impersonating it.
+            Answer(Of frmDataSource)(Sub(dialog)
+                                         dialog.rb2.Checked = True
+                                         dialog.txtID.Text = "sa"
+                                         dialog.chkSetUser.Checked = True
+                                         dialog.Button1.PerformClick()
+                                     End Sub)
+            form.itemDataSource.PerformClick()
+            entry = Open.Server.Catalog("/Sales/Northwind")
+            Assert.Equal("Store", sent("CredentialRetrieval"))
+            Assert.Equal("sa", sent("UserName"))
+            Assert.Equal("true", sent("ImpersonateUser"))
+            Assert.Equal("false", sent("WindowsCredentials"))
+
+            'Closing the window cancels.
+            Dim count = Node(form, "/Sales").Nodes.Count
+            Answer(Of frmDataSource)(Sub(dialog) dialog.Close())
+            form.itemDataSource.PerformClick()
+            Assert.Equal(count, Node(form, "/Sales").Nodes.Count)
         End Using
     End Sub
 
@@ -119,7 +161,10 @@ Public Class CatalogTests
                                 CType(part("fileNameComboBox"), ComboBox).Text = String.Join(" ", files.Select(Function(f) """" & f & """"))
                                 CType(part("openSaveButton"), Button).PerformClick()
                             End Sub, "DialogForm")
-            form.itemImport.PerformClick()
+            'The first file is open in another program meanwhile.
+            Using other As New IO.FileStream(files(0), IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+                form.itemImport.PerformClick()
+            End Using
             For Each file In files
                 Dim name = IO.Path.GetFileNameWithoutExtension(file)
                 Assert.Equal(IO.File.ReadAllBytes(file), Open.Server.Catalog("/Sales/" & name).Definition)

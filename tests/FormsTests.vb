@@ -31,6 +31,7 @@ Public Class FormsTests
         Using form = Connect(Guarded.Url, integrated:=False)
             Assert.Contains("HTTP status", form.lblMsg.Text)
             Assert.Null(Node(form, "/Sales"))
+            Assert.False(form.refreshButton.Enabled)
 
             AnswerAuth("alice", "secret")
             form.mnuAuth.PerformClick()
@@ -63,6 +64,12 @@ Public Class FormsTests
             Assert.False(dialog.Visible)
             Assert.Equal("this year", Open.Server.Catalog("/Sales/2024").Properties("Description"))
             Assert.Equal(1, Node(form, "/Sales/2024").ImageIndex)
+
+            'A name that is taken: the server's refusal is shown.
+            form.itemNewFolder.PerformClick()
+            dialog.Button1.PerformClick()
+            Assert.Contains("already exists", form.lblMsg.Text)
+            Assert.Single(Node(form, "/Sales").Nodes.Find("2024", False))
         End Using
     End Sub
 
@@ -78,6 +85,12 @@ Public Class FormsTests
             dialog.Button1.PerformClick()
             Assert.False(dialog.Visible)
             Assert.Equal("all sales", Open.Server.Catalog("/Sales").Properties("Description"))
+
+            'The server refuses: the item is gone since the listing.
+            Open.Server.Catalog.Remove("/Sales")
+            form.itemEdit.PerformClick()
+            dialog.Button1.PerformClick()
+            Assert.Contains("cannot be found", form.lblMsg.Text)
         End Using
     End Sub
 

@@ -75,6 +75,22 @@ Friend Module Harness
         GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.TreeView1, {e})
     End Sub
 
+    'Starts dragging a node as the mouse does and gives back what the tree hands to the drag, read
+    'from Mono's X11 drag loop (which runs posted calls), and then let go there without a drop.
+    Friend Function Drag(ByVal form As Form1, ByVal source As TreeNode) As Object
+        Dim dnd = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Dnd", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim dragged As Object = Nothing
+        form.BeginInvoke(Sub()
+                             Dim data = dnd.GetType().GetField("drag_data", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dnd)
+                             dragged = data.GetType().GetField("Data").GetValue(data)
+                             dnd.GetType().GetField("tracking", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(dnd, False)
+                             form.TreeView1.Invalidate()
+                         End Sub)
+        GetType(TreeView).GetMethod("OnItemDrag", BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(form.TreeView1, {New ItemDragEventArgs(MouseButtons.Left, source)})
+        Return dragged
+    End Function
+
     'The visible form of type T that was opened last.
     Friend Function Opened(Of T As Form)(Optional ByVal kind As String = Nothing) As T
         Return Application.OpenForms.OfType(Of T)().LastOrDefault( _

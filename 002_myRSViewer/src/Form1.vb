@@ -26,7 +26,7 @@ Public Class Form1
         Unknown
         Folder
         Report
-        Image
+        Resource
         LinkedReport
         DataSource
         Model
@@ -57,8 +57,10 @@ Public Class Form1
 
         Me.Text = rsSrv.Url
         ShowTree()
-        If lblMsg.Text = "" Then lblMsg.Text = "連線成功"
-        EnableButtons(True)
+        If lblMsg.Text = "" Then
+            lblMsg.Text = "連線成功"
+            EnableButtons(True)
+        End If
 
 
     End Sub
@@ -232,9 +234,14 @@ Public Class Form1
         srcNode = e.Data.GetData("System.Windows.Forms.TreeNode", True)
         Me.lblMsg.Text = srcNode.FullPath.Replace("\", "/").Substring(1) & " 移到 " & _
             dstNode.FullPath.Replace("\", "/").Substring(1) & "/" & srcNode.Text
-        ' The server move runs first, so a failure throws before the tree or col change.
-        Me.rsSrv.MoveItem(srcNode.FullPath.Replace("\", "/").Substring(1), _
-            dstNode.FullPath.Replace("\", "/").Substring(1) & "/" & srcNode.Text)
+        ' The server move runs first, so a failure is shown before the tree or col change.
+        Try
+            Me.rsSrv.MoveItem(srcNode.FullPath.Replace("\", "/").Substring(1), _
+                dstNode.FullPath.Replace("\", "/").Substring(1) & "/" & srcNode.Text)
+        Catch ex As Exception
+            Me.lblMsg.Text = ex.Message
+            Exit Sub
+        End Try
 
         Dim newNode As TreeNode
         newNode = srcNode.Clone
@@ -244,12 +251,15 @@ Public Class Form1
 
         '更新 col 集合，將舊有節點更新為新節點資料
         Dim element As CatalogItem
-        element = col.Item(srcNode.FullPath.Replace("\", "/").Substring(1))
-        element.Path = newNode.FullPath.Replace("\", "/").Substring(1)
-        ' The new key is added before the old one is removed, while srcNode is still in the tree
-        ' and its old FullPath can still be read.
-        col.Add(element, newNode.FullPath.Replace("\", "/").Substring(1))
-        col.Remove(srcNode.FullPath.Replace("\", "/").Substring(1))
+        ' Items uploaded or created since the last refresh have no entry to update.
+        If col.Contains(srcNode.FullPath.Replace("\", "/").Substring(1)) Then
+            element = col.Item(srcNode.FullPath.Replace("\", "/").Substring(1))
+            element.Path = newNode.FullPath.Replace("\", "/").Substring(1)
+            ' The new key is added before the old one is removed, while srcNode is still in the tree
+            ' and its old FullPath can still be read.
+            col.Add(element, newNode.FullPath.Replace("\", "/").Substring(1))
+            col.Remove(srcNode.FullPath.Replace("\", "/").Substring(1))
+        End If
 
         '從原有節點刪除
         srcNode.Parent.Nodes.Remove(srcNode)
@@ -275,7 +285,7 @@ Public Class Form1
         If Me.TreeView1.SelectedNode Is Nothing Then
             Exit Sub
         End If
-        Me.TreeView1.DoDragDrop(Me.TreeView1.SelectedNode, DragDropEffects.Move)
+        Me.TreeView1.DoDragDrop(e.Item, DragDropEffects.Move)
     End Sub
 
     Private Sub itemImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemImport.Click
@@ -313,7 +323,7 @@ Public Class Form1
                 '取得不含副檔名的報表名稱
                 strReportName = strReportName.Substring(0, strReportName.Length - 4)
                 '開啟檔案
-                Dim fs As System.IO.Stream = System.IO.File.Open(strFiles(i), IO.FileMode.Open)
+                Dim fs As System.IO.Stream = System.IO.File.Open(strFiles(i), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
 
                 Try
                     Cursor.Current = Cursors.WaitCursor
@@ -324,7 +334,7 @@ Public Class Form1
                     'Close the File Stream
                     fs.Close()
                     'Upload new report definition
-                    rsSrv.CreateReportEditSession(strReportName, GetRSPath(), bytes, Nothing)
+                    rsSrv.CreateCatalogItem("Report", strReportName, GetRSPath(), False, bytes, Nothing, Nothing)
                     Me.TreeView1.SelectedNode.Nodes.Add(strReportName, strReportName, ItemType.Report, ItemType.Report)
                 Catch ex As Exception
                     Me.lblMsg.Text = ex.ToString
@@ -354,8 +364,12 @@ Public Class Form1
 
     Private Sub m_addFolder_OnAdd(ByVal name As String, ByVal desc As String) Handles m_addFolder.OnAdd
         ' The folder is created under the selected path and then mirrored as a child node.
-        rsSrv.CreateFolder(name, GetRSPath, CreateDescription(desc))
-        Me.TreeView1.SelectedNode.Nodes.Add(name, name, ItemType.Folder, ItemType.Folder)
+        Try
+            rsSrv.CreateFolder(name, GetRSPath, CreateDescription(desc))
+            Me.TreeView1.SelectedNode.Nodes.Add(name, name, ItemType.Folder, ItemType.Folder)
+        Catch ex As Exception
+            lblMsg.Text = ex.Message
+        End Try
     End Sub
 
     Private Sub itemDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemDelete.Click
@@ -427,7 +441,11 @@ Public Class Form1
     End Sub
 
     Private Sub frmEdit_OnEdit(ByVal path As String, ByVal desc As String) Handles frmEdit.OnEdit
-        rsSrv.SetProperties(path, CreateDescription(desc))
+        Try
+            rsSrv.SetProperties(path, CreateDescription(desc))
+        Catch ex As Exception
+            Me.lblMsg.Text = ex.Message
+        End Try
     End Sub
 
     Private Sub itemEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemEdit.Click
@@ -440,6 +458,8 @@ Public Class Form1
             Exit Sub
         End If
         Me.frmDataSource.ShowDialog()
+        ' frmDataSource ends by hiding, not closing; under Mono that leaves this form disabled.
+        Me.Enabled = True
         ' The form is modal, so bolCancel is final when read here.
         If frmDataSource.bolCancel Then
             Exit Sub
@@ -472,7 +492,7 @@ Public Class Form1
     Private Function GetRSPath() As String
         '取得目前所選擇的節點的完整 Reporting 服務路徑
         Dim strPath As String
-        If TreeView1.SelectedNode Is Nothing Or TreeView1.SelectedNode.FullPath = "/" Then
+        If TreeView1.SelectedNode Is Nothing OrElse TreeView1.SelectedNode.FullPath = "/" Then
             strPath = "/"
         Else
             ' Worked example: a node under the root has FullPath "/\Sales\Q1". Replacing the

@@ -25,11 +25,11 @@ Namespace rs
             Return CType(Me.Invoke("CreateDataSource", New Object() {DataSource, Parent, Overwrite, Definition, Properties})(0), CatalogItem)
         End Function
 
-        <SoapDocumentMethodAttribute(ns & "/CreateReportEditSession", RequestNamespace:=ns, ResponseNamespace:=ns)> _
-        Public Function CreateReportEditSession(ByVal Report As String, ByVal Parent As String, ByVal Definition() As Byte, <System.Runtime.InteropServices.OutAttribute()> ByRef Warnings() As Warning) As <XmlElementAttribute("EditSessionID")> String
-            Dim results() As Object = Me.Invoke("CreateReportEditSession", New Object() {Report, Parent, Definition})
+        <SoapDocumentMethodAttribute(ns & "/CreateCatalogItem", RequestNamespace:=ns, ResponseNamespace:=ns)> _
+        Public Function CreateCatalogItem(ByVal ItemType As String, ByVal Name As String, ByVal Parent As String, ByVal Overwrite As Boolean, ByVal Definition() As Byte, ByVal Properties() As [Property], <System.Runtime.InteropServices.OutAttribute()> ByRef Warnings() As Warning) As <XmlElementAttribute("ItemInfo")> CatalogItem
+            Dim results() As Object = Me.Invoke("CreateCatalogItem", New Object() {ItemType, Name, Parent, Overwrite, Definition, Properties})
             Warnings = CType(results(1), Warning())
-            Return CStr(results(0))
+            Return CType(results(0), CatalogItem)
         End Function
 
         <SoapDocumentMethodAttribute(ns & "/DeleteItem", RequestNamespace:=ns, ResponseNamespace:=ns)> _

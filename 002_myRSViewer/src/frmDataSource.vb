@@ -22,23 +22,26 @@ Public Class frmDataSource
             .Extension = cmbExtension.Text
             If rb1.Checked Then
                 .CredentialRetrieval = rs.CredentialRetrievalEnum.Prompt
-                .ImpersonateUser = chkWindows.Checked
+                .WindowsCredentials = chkWindows.Checked
                 .Prompt = txtPrompt.Text
 
             Else
                 ' def is reused across showings, so fields of the modes not chosen are cleared
                 ' rather than kept from an earlier OK.
                 .Prompt = Nothing
+                .WindowsCredentials = False
             End If
             If rb2.Checked Then
                 .CredentialRetrieval = rs.CredentialRetrievalEnum.Store
                 .WindowsCredentials = chkWindows2.Checked
-                .ImpersonateUserSpecified = chkSetUser.Checked
+                .ImpersonateUser = chkSetUser.Checked
+                .ImpersonateUserSpecified = True
                 .Password = txtPwd.Text
                 .UserName = txtID.Text
             Else
                 .Password = Nothing
                 .UserName = Nothing
+                .ImpersonateUser = False
             End If
             If rb3.Checked Then .CredentialRetrieval = rs.CredentialRetrievalEnum.Integrated
             If rb4.Checked Then .CredentialRetrieval = rs.CredentialRetrievalEnum.None
@@ -108,9 +111,11 @@ Public Class frmDataSource
 
     ''' <summary>
     ''' Closing is cancelled and the form only hidden, so def and the fields survive for the caller;
-    ''' bolCancel keeps the False set on Activated.
+    ''' closing the window while it shows counts as Cancel. OK and Cancel hide it first, which also
+    ''' ends up here.
     ''' </summary>
     Private Sub frmDataSource_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Me.Visible Then bolCancel = True
         e.Cancel = True
         Me.Hide()
     End Sub

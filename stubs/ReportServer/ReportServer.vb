@@ -92,15 +92,16 @@ Public Class CatalogServer
                 Dim entry As CatalogEntry = Add(arg("Parent"), arg("DataSource"), "DataSource", arg("Overwrite") = "true", request)
                 entry.DataSource = request.Element(ns + "Definition")
                 Return ItemXml("ItemInfo", entry)
-            Case "CreateReportEditSession"
+            Case "CreateCatalogItem"
                 Dim definition As Byte() = Convert.FromBase64String(arg("Definition"))
                 Try
                     XDocument.Load(New IO.MemoryStream(definition))
                 Catch ex As Xml.XmlException
                     Throw New InvalidOperationException("The report definition is not valid XML: " & ex.Message)
                 End Try
-                Add(arg("Parent"), arg("Report"), "Report", False, request).Definition = definition
-                Return New XElement(ns + "EditSessionID", Guid.NewGuid().ToString())
+                Dim entry As CatalogEntry = Add(arg("Parent"), arg("Name"), arg("ItemType"), arg("Overwrite") = "true", request)
+                entry.Definition = definition
+                Return ItemXml("ItemInfo", entry)
             Case "DeleteItem"
                 Dim entry As CatalogEntry = Find(arg("ItemPath"))
                 For Each moved In Below(entry.Path).Concat({entry}).ToList()
