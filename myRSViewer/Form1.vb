@@ -107,9 +107,9 @@ Public Class Form1
             ' col maps a server path to its CatalogItem. Only ShowTree and the drag move fill it,
             ' so nodes added later by upload or create have no entry until the tree is refreshed.
             col.Clear() '清除 Collection
-            ' Image index 1 is ItemType.Folder, so the root counts as a folder for IsFolder and as
-            ' a drop target.
-            Dim root = Me.TreeView1.Nodes.Add("/", "/", 1, 1) '新增根目錄的節點
+            ' The root gets the folder image, so it counts as a folder for IsFolder and as a drop
+            ' target.
+            Dim root = Me.TreeView1.Nodes.Add("/", "/", ItemType.Folder, ItemType.Folder) '新增根目錄的節點
 
             Dim children() As CatalogItem = Nothing '用來放置下層所有目錄元素
             children = rsSrv.ListChildren("/", True)
@@ -152,8 +152,7 @@ Public Class Form1
         ' Existing nodes are found by key, so a shared parent folder is reused rather than added
         ' twice.
         If node.Nodes(strNodeText) Is Nothing Then
-            childNode = node.Nodes.Add(strNodeText, strNodeText, _
-                                                    CType(iType, Integer), CType(iType, Integer))
+            childNode = node.Nodes.Add(strNodeText, strNodeText, iType, iType)
             ' create the ToolTip Text
             childNode.ToolTipText = CType(col.Item(childNode.FullPath.Replace("\", "/").Substring(1)), _
              CatalogItem).Description
@@ -207,10 +206,10 @@ Public Class Form1
     Private Sub itemDetail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemDetail.Click
         '顯示物件詳細資料
         Try
-            Dim rs As New frmProperty
-            rs.strPath = GetRSPath()
-            rs.rsSrv = Me.rsSrv
-            rs.Show()
+            Dim frmProp As New frmProperty
+            frmProp.strPath = GetRSPath()
+            frmProp.rsSrv = Me.rsSrv
+            frmProp.Show()
         Catch ex As Exception
             lblMsg.Text = ex.Message
         End Try
@@ -522,7 +521,7 @@ Public Class Form1
     Private Function IsFolder() As Boolean
         '是否為目錄
         lblMsg.Text = ""
-        ' Because the root has image 1, it passes this check.
+        ' Because the root has the folder image, it passes this check.
         If Me.TreeView1.SelectedNode Is Nothing OrElse _
             Me.TreeView1.SelectedNode.ImageIndex <> ItemType.Folder Then
             lblMsg.Text = "請先選擇到目錄"
