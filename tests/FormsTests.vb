@@ -104,6 +104,19 @@ Public Class FormsTests
                 Assert.Equal("Report", values("TypeName"))
                 Assert.Equal("9", values("Size"))
             End Using
+
+            SelectNode(form, "/")
+            form.itemDetail.PerformClick()
+            Using dialog = Opened(Of frmProperty)()
+                Assert.Equal("Folder", dialog.lvProperty.Items(2).SubItems(1).Text)
+            End Using
+            Open.Server.Catalog.Remove("/Sales")
+            SelectNode(form, "/Sales")
+            Dim answered = MessagesAnswered
+            AnswerMessage(DialogResult.OK)
+            form.itemDetail.PerformClick()
+            Assert.Equal(answered + 1, MessagesAnswered)
+            Opened(Of frmProperty)().Dispose()
         End Using
     End Sub
 

@@ -120,7 +120,7 @@ Public Class CatalogServer
             Case "SetProperties"
                 SetProperties(Find(arg("ItemPath")), request)
             Case "GetProperties"
-                Dim entry As CatalogEntry = Find(arg("ItemPath"))
+                Dim entry As CatalogEntry = If(arg("ItemPath") = "/", New CatalogEntry With {.Path = "/", .TypeName = "Folder"}, Find(arg("ItemPath")))
                 Dim values As New Dictionary(Of String, String) From { _
                     {"Name", ItemName(entry.Path)}, {"Path", entry.Path}, {"TypeName", entry.TypeName}}
                 If entry.Definition IsNot Nothing Then values("Size") = entry.Definition.Length.ToString()
